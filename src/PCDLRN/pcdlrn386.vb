@@ -1,0 +1,9 @@
+Imports System.Runtime.InteropServices
+
+Namespace PCDLRN
+''' <summary>
+''' TypeIdentifier matches this delegate to the library's event type by GUID and name.
+''' </summary>
+<TypeIdentifier("925bab7d-cb47-437b-a34b-06f4b2f42877", "PCDLRN.IApplicationEvents_OnEndExecutionEventHandler")> _
+Public Delegate Sub IApplicationEvents_OnEndExecutionEventHandler(<MarshalAs(UnmanagedType.Interface)> ByVal PartProg As PartProgram, ByVal TerminationType As Integer)
+End Namespace
