@@ -5,7 +5,10 @@ Module mdlPcdConnect
     Public PcdPart As PCDLRN.PartProgram
 
 
-    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
+    Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" (ByVal lpClassName As String, <MarshalAs(UnmanagedType.LPStr)> ByVal lpWindowName As String) As Integer
+    Sub Main()
+        Console.WriteLine(PcdConnect())
+    End Sub
     Public Function PcdConnect() As Boolean
         Try
             ' FindWindow returns 0 without a window; checked first, since GetObject with an empty
